@@ -1,0 +1,650 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Dim I As Integer
+
+        I = 1
+        信道表DataGridView.RowCount = 16
+        信道表DataGridView.TopLeftHeaderCell.Value = "信道"
+        通信端口COM1ToolStripMenuItem1.Checked = True
+        语言模式中文ToolStripMenuItem.Checked = True
+        取消Button.Enabled = False
+        最大频点TextBox.Enabled = False
+        最小频点TextBox.Enabled = False
+        显示日期ToolStripStatusLabel2.Text = Date.Now
+        Timer1.Enabled = True
+        ' Appends to the designer title; the combo handler instead resets the title to "TG-360"
+        ' first. Example after choosing TG-360: "TG-360    [ TG-360   400 - 480 MHz  ]".
+        Me.Text = Me.Text + "    [ " + 机型选择ComboBox.Text + "   " + 最小频点TextBox.Text + " - " + 最大频点TextBox.Text + " MHz  ]"
+
+        If SerialPort1.IsOpen = True Then
+            SerialPort1.Close()
+        End If
+        I = 1
+        Do While I <= 5
+            On Error Resume Next
+            SerialPort1.PortName = "COM" & I
+            SerialPort1.Open()
+            ' Code 0 means the port opened and is closed again at once; 57 disables that port's
+            ' menu item; any other code leaves the item enabled.
+            Select Case Err.Number
+                Case 0
+                    SerialPort1.Close()
+                Case 57
+                    ' Menu items map to COM1–COM5 in order; ToolStripMenuItem1–3 stand for
+                    ' COM3–COM5.
+                    Select Case I
+                        Case 1
+                            通信端口COM1ToolStripMenuItem1.Enabled = False
+                        Case 2
+                            通信端口COM2ToolStripMenuItem1.Enabled = False
+                        Case 3
+                            ToolStripMenuItem1.Enabled = False
+                        Case 4
+                            ToolStripMenuItem2.Enabled = False
+                        Case 5
+                            ToolStripMenuItem3.Enabled = False
+                    End Select
+                    SerialPort1.Close()
+
+            End Select
+            ' On Error Resume Next does not clear Err after a statement that succeeds, so without
+            ' this reset a later port that opens would still show the previous code.
+            Err.Number = 0
+            I = I + 1
+        Loop
+        ' Leaves the port set to COM1 and closed, matching the COM1 item checked above.
+        SerialPort1.PortName = "COM1"
+        SerialPort1.Close()
+
+     
+    End Sub
+
+    Private Sub 退出Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 退出Button.Click
+        If 语言模式中文ToolStripMenuItem.Checked = True Then
+            If (MsgBox("是否要退出TG-360程序", MsgBoxStyle.YesNo, "TG-360写频软件") = MsgBoxResult.Yes) Then
+                SerialPort1.Close()
+                Me.Close()
+            End If
+        Else
+            If (MsgBox("whether to exit the TG-360 program", MsgBoxStyle.YesNo, "TG-360 write frequency software ") = MsgBoxResult.Yes) Then
+                SerialPort1.Close()
+                Me.Close()
+            End If
+        End If
+    End Sub
+
+    Private Sub 信道表DataGridView_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles 信道表DataGridView.Leave
+        信道表DataGridView.ClearSelection()
+    End Sub
+
+    Private Sub 信道表DataGridView_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 信道表DataGridView.RowPostPaint
+        Dim w As Brush = New SolidBrush(信道表DataGridView.RowHeadersDefaultCellStyle.ForeColor)
+        ' Rows are numbered from 1 in the header: row index 0 shows "1".
+        e.Graphics.DrawString((e.RowIndex + 1).ToString(), 信道表DataGridView.DefaultCellStyle.Font, w, e.RowBounds.Location.X + 12, e.RowBounds.Location.Y + 5)
+    End Sub
+
+    Private Sub 读频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频Button.Click
+        Dim temp1 As String
+        Dim temp2 As String
+        If 语言模式中文ToolStripMenuItem.Checked = True Then
+            temp1 = "确定进行读频操作"
+            temp2 = "读频操作提示框"
+        Else
+            temp1 = "OK to read frequency operation"
+            temp2 = "read frequency operation prompts box"
+        End If
+        If (MsgBox(temp1, MsgBoxStyle.YesNo, temp2) = MsgBoxResult.Yes) Then
+            Try
+                ' An already open port is reused; if Open fails the buttons stay as they are and
+                ' nothing is sent.
+                If SerialPort1.IsOpen = False Then
+                    SerialPort1.Open()
+
+                End If
+            Catch ex As Exception
+                If 语言模式中文ToolStripMenuItem.Checked = True Then
+                    temp1 = "无法打开串口,请检查端口是否被其它程序占用!!!"
+                    temp2 = "示例通讯"
+                Else
+                    temp1 = "Can not open serial port, check whether the port is occupied by another program!!!"
+                    temp2 = "Example Radio"
+                End If
+                MsgBox(temp1, MsgBoxStyle.OkOnly, temp2)
+                Exit Sub
+            End Try
+            写频Button.Enabled = False
+            读频Button.Enabled = False
+            取消Button.Enabled = True
+            新建ToolStripMenuItem1_Click(sender, e)
+
+            Rsr232_page_add = 0
+            Rsr232_add = 0
+            ' &H52 sends state 2 into the read branch; the write button uses &H57.
+            Rsr232_com = &H52
+            Rsr232_read_js = 1
+            Rsr232_status = 0
+            ' Nulls are dropped while waiting for the one-byte 0x06 in state 0.
+            SerialPort1.DiscardNull = True
+            Rsr232_read_write_end_BJ = False
+            Rsr232_Start_Flag = False
+            Jian_duo_show_value = 0
+            Rsr232_com_jian_duo_value = "read_com"
+            Timer1.Enabled = True
+            ' The radio's 0x06 reply to this opening sequence moves DataReceived out of state 0.
+            Rsr232_Write()
+        Else
+            SerialPort1.Close()
+        End If
+    End Sub
+
+    Private Sub 写频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写频Button.Click
+        If 语言模式中文ToolStripMenuItem.Checked = True Then
+            Temp1 = "确定进行写频操作"
+            temp2 = "写频操作提示框"
+        Else
+            Temp1 = "OK to write frequency operation,"
+            temp2 = "Write-frequency operation prompts box"
+        End If
+
+        If (MsgBox(Temp1, MsgBoxStyle.YesNo, temp2) = MsgBoxResult.Yes) Then
+            Try
+                If SerialPort1.IsOpen = False Then
+                    SerialPort1.Open()
+                End If
+            Catch ex As Exception
+                If 语言模式中文ToolStripMenuItem.Checked = True Then
+                    Temp1 = "无法打开串口,请检查端口是否被其它程序占用!!!"
+                    temp2 = "示例通讯"
+                Else
+                    Temp1 = "Can not open serial port, check whether the port is occupied by another program!!!"
+                    temp2 = "Example Radio"
+                End If
+                MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                Exit Sub
+            End Try
+            读频Button.Enabled = False
+            写频Button.Enabled = False
+            取消Button.Enabled = True
+
+            Rsr232_page_add = 0
+            Rsr232_add = 0
+            Rsr232_com = &H57
+            Rsr232_read_js = 1
+            Rsr232_status = 0
+            Rsr232_read_write_end_BJ = False
+            Rsr232_Start_Flag = False
+            Jian_duo_show_value = 0
+            Rsr232_com_jian_duo_value = "write_com"
+            SerialPort1.DiscardNull = True
+            ' Here the opening sequence goes out before the timer starts; the read button does it
+            ' in the other order.
+            Rsr232_Write()
+            Timer1.Enabled = True
+
+        Else
+            SerialPort1.Close()
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' This parameterless overload only sends the fixed 7-byte opening sequence; the calls with a
+    ''' name, page and address resolve to another overload.
+    ''' </summary>
+    Public Sub Rsr232_Write()
+        Dim Buffer() As Byte
+        ReDim Buffer(6)
+
+
+        Buffer(0) = &H50 '开始字符
+        Buffer(1) = &H52
+        Buffer(2) = &H4F
+        Buffer(3) = &H47
+        Buffer(4) = &H52
+        Buffer(5) = &H41
+        Buffer(6) = &H4D
+
+        SerialPort1.Write(Buffer, 0, 7)
+    End Sub
+
+    Private Sub 机型选择ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 机型选择ComboBox.SelectedIndexChanged
+        Select Case 机型选择ComboBox.Text
+            Case "TG-360"
+                最小频点TextBox.Text = "400"
+                最大频点TextBox.Text = "480"
+        End Select
+        ' Reset before appending so each change replaces the bracket text instead of adding
+        ' another one.
+        Me.Text = "TG-360"
+        Me.Text = Me.Text + "    [ " + 机型选择ComboBox.Text + "   " + 最小频点TextBox.Text + " - " + 最大频点TextBox.Text + " MHz  ]"
+    End Sub
+
+
+    Private Sub 宽窄带ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Text = "TG-360"
+        Me.Text = Me.Text + "    [ " + 机型选择ComboBox.Text + "   " + 最小频点TextBox.Text + " - " + 最大频点TextBox.Text + " MHz  ]"
+    End Sub
+
+    Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+        ' Sized from Rsr232_read_js as it stands when the event fires, so each state must set
+        ' Rsr232_read_js before the Write that prompts the next reply. Dim (n) gives n + 1
+        ' elements, so the buffer always has one slot more than the read below fills.
+        Dim Read_Buffer(Rsr232_read_js + 1) As Byte
+        Dim Com_js As Integer
+        Dim Com_i As Integer
+        Dim Send_Buffer(0) As Byte
+        Send_Buffer(0) = &H2
+        Dim Send_OK(0) As Byte
+        Send_OK(0) = &H6
+        Dim Send_End(0) As Byte
+        Send_End(0) = &H45
+
+        Dim Enter_p90_rx(7) As Byte '通信开始字符
+        Enter_p90_rx(0) = &H50
+        Enter_p90_rx(1) = &H33
+        Enter_p90_rx(2) = &H32
+        Enter_p90_rx(3) = &H30
+        Enter_p90_rx(4) = &H37
+        Enter_p90_rx(5) = &H33
+        Enter_p90_rx(6) = &H33
+        Enter_p90_rx(7) = &HFF
+
+        Dim Send_add_p90_buffer(11) As Byte '写地址的通信缓冲区
+        Send_add_p90_buffer(0) = &H57
+        Send_add_p90_buffer(1) = &H3
+        Send_add_p90_buffer(2) = &HD0
+        Send_add_p90_buffer(3) = &H8
+        Send_add_p90_buffer(4) = &H0
+        Send_add_p90_buffer(5) = &H0
+        Send_add_p90_buffer(6) = &HF4
+        Send_add_p90_buffer(7) = &H37
+        Send_add_p90_buffer(8) = &H30
+        Send_add_p90_buffer(9) = &H31
+        Send_add_p90_buffer(10) = &H33
+        Send_add_p90_buffer(11) = &H50
+
+        ' Counts events only after the radio has answered the first 0x06; both buttons reset it to
+        ' 0.
+        If Rsr232_Start_Flag Then
+            Jian_duo_show_value = Jian_duo_show_value + 1
+        End If
+        ' Read returns up to Rsr232_read_js + 1 bytes, as many as are already buffered; entries it
+        ' does not fill stay 0.
+        SerialPort1.Read(Read_Buffer, 0, Rsr232_read_js + 1)
+        Select Case Rsr232_status
+            Case 0
+                If Read_Buffer(0) = &H6 Then  '开机黑屏状态
+                    Rsr232_Start_Flag = True
+                    Rsr232_status = 1
+                    ' 8 makes the next read 9 bytes; the first 8 must equal Enter_p90_rx.
+                    Rsr232_read_js = 8
+                    ' Nulls are kept from here so zero bytes in the 8-byte identity reply stay in
+                    ' place for the compare.
+                    SerialPort1.DiscardNull = False
+                    SerialPort1.Write(Send_Buffer, 0, 1)
+                    Threading.Thread.Sleep(25)
+                Else
+                    ' Any first byte other than 0x06 leaves the state at 0 and waits for the next
+                    ' event without resending.
+                    Exit Sub
+                End If
+
+            Case 1
+                Com_js = 0
+                For Com_i = 0 To 7
+                    If Read_Buffer(Com_i) = Enter_p90_rx(Com_i) Then
+                        Com_js = Com_js + 1
+                    End If
+                Next
+                If Com_js = 8 Then
+                    SerialPort1.DiscardNull = True
+                    Rsr232_status = 2
+                    Rsr232_read_js = 1
+                    SerialPort1.Write(Send_OK, 0, 1)
+                Else
+                    ' A mismatch keeps state 1 and sends nothing, so the next event is again
+                    ' compared as an identity reply.
+                    Exit Sub
+                End If
+
+            Case 2
+                If Read_Buffer(0) = &H6 Then '发送的是身份确认码，开始写地址序列
+                    '发送写地址序列的开始第一个字符
+                    Select Case Rsr232_com
+                        Case &H52 '读
+                            Rsr232_page_add = 0
+                            Rsr232_add = 0
+                            Rsr232_status = 3
+                            ' 16*4 + 4 = 68, so each block read takes 69 bytes.
+                            Rsr232_read_js = (16 * 4) + 4
+                            SerialPort1.DiscardNull = False
+                            Rsr232_write_add()
+                            ' &H64 = 100 ms pause after each block request.
+                            Threading.Thread.Sleep(&H64)
+                        Case &H57 '写
+                            Rsr232_page_add = 0
+                            Rsr232_add = 0
+                            Rsr232_status = 4
+                            Rsr232_read_js = 1
+                            SerialPort1.DiscardNull = False
+                            ' The first block of a write goes out here at page 0, address 0; each
+                            ' later one follows a 0x06 in state 4.
+                            Rsr232_Write("write_0xff", Rsr232_page_add, Rsr232_add)
+                    End Select
+                Else
+                    Exit Sub
+                End If
+
+            Case 3
+                Select Case Read_Buffer(0)
+                    Case &H57
+                        Dim Read_f_js As Integer
+                        Dim Temp As Integer
+                        Read_f_js = 4
+                        Temp = 0
+                        ' Only page 0 shows four consecutive channels per block; page 1 is handled
+                        ' below and later pages show nothing.
+                        If 1 > Rsr232_page_add Then
+                            Channel_show_true = True
+
+                        ElseIf Rsr232_page_add = 1 Then
+                            ' At page 1, address 0 only the record at Channel_count (16 for
+                            ' address 0x01, 0x00) is shown, then Option_show reads the same
+                            ' buffer.
+                            If Rsr232_add = 0 Then
+                                ' Bytes 1 and 2 are taken as a high and low address divided by 16:
+                                ' 0x00, 0x40 gives 0*16 + 64/16 = 4. "/" is floating division and
+                                ' the Integer assignment rounds, so 0x48 gives 4.5, stored as 4.
+                                Channel_count = Read_Buffer(1) * 16 + (Read_Buffer(2) / 16)
+                                Call Channel_f_show(Read_Buffer, Channel_count)
+                                Call Channle_f_option_show(Read_Buffer, Channel_count)
+                                Call Option_show(Read_Buffer)
+                            End If
+                            If Rsr232_add = 64 Then
+
+                                Dim nStart As Integer
+                                Dim nEnd As Integer
+                                Dim nStart1 As Integer
+                                Dim nEnd1 As Integer
+                                ' Bytes 64 and 66 hold one bit per row for rows 0–7 (bit 0 = row
+                                ' 0), bytes 65 and 67 for rows 8–15. A clear bit in nStart leaves
+                                ' that row's 频率偏移 cell unchanged; when it is set, a set bit in
+                                ' nEnd picks Items(0) and a clear one Items(1).
+                                nStart = Read_Buffer(64)
+                                nEnd = Read_Buffer(66)
+                                If nStart And 1 Then
+                                    If (nEnd And 1) Then
+                                        信道表DataGridView.Item("频率偏移", 0).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 0).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart And 2 Then
+                                    If (nEnd And 2) Then
+                                        信道表DataGridView.Item("频率偏移", 1).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 1).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart And 4 Then
+                                    If (nEnd And 4) Then
+                                        信道表DataGridView.Item("频率偏移", 2).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 2).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart And 8 Then
+                                    If (nEnd And 8) Then
+                                        信道表DataGridView.Item("频率偏移", 3).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 3).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart And 16 Then ' 0x10
+                                    If (nEnd And 16) Then
+                                        信道表DataGridView.Item("频率偏移", 4).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 4).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart And 32 Then
+                                    If (nEnd And 32) Then
+                                        信道表DataGridView.Item("频率偏移", 5).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 5).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart And 64 Then
+                                    If (nEnd And 64) Then
+                                        信道表DataGridView.Item("频率偏移", 6).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 6).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart And 128 Then
+                                    If (nEnd And 128) Then
+                                        信道表DataGridView.Item("频率偏移", 7).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 7).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+
+                                nStart1 = Read_Buffer(65)
+                                nEnd1 = Read_Buffer(67)
+                                If nStart1 And 1 Then
+                                    If (nEnd1 And 1) Then
+                                        信道表DataGridView.Item("频率偏移", 8).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 8).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart1 And 2 Then
+                                    If (nEnd1 And 2) Then
+                                        信道表DataGridView.Item("频率偏移", 9).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 9).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart1 And 4 Then
+                                    If (nEnd1 And 4) Then
+                                        信道表DataGridView.Item("频率偏移", 10).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 10).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart1 And 8 Then
+                                    If (nEnd1 And 8) Then
+                                        信道表DataGridView.Item("频率偏移", 11).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 11).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart1 And 16 Then ' 0x10
+                                    If (nEnd1 And 16) Then
+                                        信道表DataGridView.Item("频率偏移", 12).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 12).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart1 And 32 Then
+                                    If (nEnd1 And 32) Then
+                                        信道表DataGridView.Item("频率偏移", 13).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 13).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart1 And 64 Then
+                                    If (nEnd1 And 64) Then
+                                        信道表DataGridView.Item("频率偏移", 14).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 14).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                                If nStart1 And 128 Then
+                                    If (nEnd1 And 128) Then
+                                        信道表DataGridView.Item("频率偏移", 15).Value = 频率偏移.Items(0)
+                                    Else
+                                        信道表DataGridView.Item("频率偏移", 15).Value = 频率偏移.Items(1)
+                                    End If
+                                End If
+                            End If
+                            ' Page 1 never runs the four-channel display below.
+                            Channel_show_true = False
+                        Else
+                            Channel_show_true = False
+                        End If
+                        If Channel_show_true = True Then '开始显示
+                            Channel_count = Read_Buffer(1) * 16 + (Read_Buffer(2) / 16)
+                            Call Channel_f_show(Read_Buffer, Channel_count)
+                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                            Channel_count = Channel_count + 1
+                            Call Channel_f_show(Read_Buffer, Channel_count)
+                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                            Channel_count = Channel_count + 1
+                            Call Channel_f_show(Read_Buffer, Channel_count)
+                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                            Channel_count = Channel_count + 1
+                            Call Channel_f_show(Read_Buffer, Channel_count)
+                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                        End If
+                        ' Back to one-byte replies with nulls dropped before acknowledging, so a
+                        ' stray 0x00 is not taken as the radio's answer.
+                        Rsr232_read_js = 1
+                        SerialPort1.DiscardNull = True
+                        SerialPort1.Write(Send_OK, 0, 1)
+
+                    Case &H6
+                        ' Rsr232_add is a Byte and Visual Basic checks overflow, so it must wrap
+                        ' at &HC0 before adding 64; 192 + 64 = 256 would throw. Each page is thus
+                        ' four 64-byte steps: 0, 64, 128, 192.
+                        If Rsr232_add = &HC0 Then   '分4页显示
+                            Rsr232_add = 0
+                            Rsr232_page_add = Rsr232_page_add + 1
+                        Else
+                            Rsr232_add = Rsr232_add + 64
+                        End If
+
+                        ' Four pages of four 64-byte blocks: once page 3, address 192 is
+                        ' acknowledged, Rsr232_page_add reaches 4 and the end byte 0x45 goes out
+                        ' instead of another request.
+                        If Rsr232_page_add = 0 + 4 Then
+                            SerialPort1.DiscardNull = False
+                            SerialPort1.Write(Send_End, 0, 1)
+
+                        Else
+                            SerialPort1.DiscardNull = False
+                            Rsr232_read_js = 16 * 4 + 4
+                            Rsr232_write_add()
+                            Threading.Thread.Sleep(&H64)
+                        End If
+
+                    ' 0x46 ends the read: state returns to 0 and the port is closed, so a new read
+                    ' reopens it in the button handler.
+                    Case &H46
+                        Rsr232_page_add = 0
+                        Rsr232_add = 0
+                        Rsr232_status = 0
+                        Rsr232_read_js = 1
+                        SerialPort1.DiscardNull = True
+                        SerialPort1.Close()
+                        If 语言模式中文ToolStripMenuItem.Checked = True Then
+                            Temp1 = "读频数据传输结束,感谢您对示例通讯产品的支持!!!"
+                            temp2 = "示例通讯"
+                        Else
+                            Temp1 = "Reading-frequency data transmission over, thank you for your support of Example Radio products!!!"
+                            temp2 = "Example Radio"
+                        End If
+                        MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                        Rsr232_read_write_end_BJ = True
+                    ' Any other first byte leaves page and address unchanged, so this asks for the
+                    ' same block again.
+                    Case Else
+                        SerialPort1.DiscardNull = False
+                        Rsr232_read_js = 16 * 4 + 4
+                        Rsr232_write_add()
+                        Threading.Thread.Sleep(&H64)
+                End Select
+
+            ' State 2 already sent the block for page 0, address 0, so each 0x06 here acknowledges
+            ' the previous block and the address is advanced before the next send.
+            Case 4
+                If Read_Buffer(0) = &H6 Then
+                    ' Same rule with steps of 16: &HF0 + 16 = 256 would overflow the Byte, so
+                    ' after 16 steps the address wraps to 0 and the page advances.
+                    If Rsr232_add = &HF0 Then
+                        Rsr232_add = 0
+                        Rsr232_page_add = Rsr232_page_add + 1
+                    Else
+                        Rsr232_add = Rsr232_add + 16
+                    End If
+                    Rsr232_read_js = 1
+                    SerialPort1.DiscardNull = False
+                    Select Case Rsr232_page_add
+                        Case 0
+                            Rsr232_Write("channel", Rsr232_page_add, Rsr232_add)
+                        Case 1
+                            ' On page 1, address 0 carries a channel, &H10–&H40 and &H60–&H70
+                            ' carry "set_option", and &H50 plus everything from &H80 up goes out
+                            ' as "write_0xff".
+                            Select Case Rsr232_add
+                                Case 0
+                                    Rsr232_Write("channel", Rsr232_page_add, Rsr232_add)
+                                Case &H10
+                                    Rsr232_Write("set_option", Rsr232_page_add, Rsr232_add)
+                                Case &H20
+                                    Rsr232_Write("set_option", Rsr232_page_add, Rsr232_add)
+                                Case &H30
+                                    Rsr232_Write("set_option", Rsr232_page_add, Rsr232_add)
+                                Case &H40
+                                    Rsr232_Write("set_option", Rsr232_page_add, Rsr232_add)
+                                Case &H60
+                                    Rsr232_Write("set_option", Rsr232_page_add, Rsr232_add)
+                                Case &H70
+                                    Rsr232_Write("set_option", Rsr232_page_add, Rsr232_add)
+                                Case Else
+                                    Rsr232_Write("write_0xff", Rsr232_page_add, Rsr232_add)
+                            End Select
+                        ' At page 3, address &H40 the end byte 0x45 goes out instead of data, so
+                        ' the last block sent is page 3, address &H30; the 0x46 branch below then
+                        ' finishes the transfer.
+                        Case 3
+                            Select Case Rsr232_add
+                                Case &H40
+                                    SerialPort1.DiscardNull = True
+                                    SerialPort1.Write(Send_End, 0, 1)
+                                Case Else
+                                    Rsr232_Write("write_0xff", Rsr232_page_add, Rsr232_add)
+                            End Select
+                        Case Else
+                            Rsr232_Write("write_0xff", Rsr232_page_add, Rsr232_add)
+                    End Select
+                ElseIf Read_Buffer(0) = &H46 Then     '结束
+                    Rsr232_page_add = 0
+                    Rsr232_add = 0
+                    Rsr232_status = 0
+                    Rsr232_read_js = 1
+                    SerialPort1.DiscardNull = True
+                    SerialPort1.Close()
+
+                    If 语言模式中文ToolStripMenuItem.Checked = True Then
+                        Temp1 = "写频数据传输结束,感谢您对示例通讯产品的支持!!!"
+                        temp2 = "示例通讯"
+                    Else
+                        Temp1 = "Write-frequency data transmission over, thank you for your support of Example Radio products!!!"
+                        temp2 = "Example Radio"
+                    End If
+                    MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                    Rsr232_read_write_end_BJ = True
+                Else
+                    ' Any other byte keeps state 4 and sends nothing.
+                    Exit Sub
+                End If
+        End Select
+    End Sub
+
+End Class

@@ -1,0 +1,56 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 关于KGP55DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 文件FToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 新建ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 编辑EToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 编程PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 设置SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 通信端口COM1ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 通信端口COM2ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 语言模式中文ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 语言模式英语ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 帮助HToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 更改频率范围ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 关于KGP55DAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打开OToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 保存SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 另存为AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 退出XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 键设定KToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 可选功能ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 测试模式TToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 从对讲机读取数据RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 向对讲机写入数据WToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 测试模式TToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents 端口显示ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents 端口状态1ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents 语言模式 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents 显示日期ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents 中文ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnglishToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents 接收频率 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 发射频率 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents QTDQT解码 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents QTDQT解码1 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents 繁忙禁发 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents 宽窄 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents 频率偏移 As System.Windows.Forms.DataGridViewComboBoxColumn
+End Class

@@ -1,0 +1,215 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+#Region "==============读取信道表数据=逆序============================"
+    ''' <summary>
+    ''' Decodes one 16-byte channel record. Channels are 1-based: the grid row is n-1 and the record
+    ''' slot is n Mod 4, so channels 4 and 8 read the first slot.
+    ''' </summary>
+    Public Sub Channel_f_show(ByVal Rsr232_read_buffe_show, ByVal Channel_count_show)
+
+        '处理信道表数据的函数
+        If Channel_count_show = 0 Then Exit Sub
+        Dim value As String = ""
+        Dim MyString_ As String
+        Dim MyString_show1 As String
+        Dim MyString_show2 As String
+        '得到第一个 16位BCD 码数据
+        If Rsr232_read_buffe_show(4 + (Channel_count_show Mod 4) * 16) = 255 Then
+            Exit Sub
+        Else
+            Dim cj As Integer = 4 + (Channel_count_show Mod 4) * 16
+            Dim cj_1 As Integer = 12 + (Channel_count_show Mod 4) * 16
+            Dim cj_begin As Integer
+
+            For cj_begin = cj To cj_1
+
+
+                ' Each byte becomes exactly two hex digits, so the later fixed Substring offsets
+                ' line up.
+                If Rsr232_read_buffe_show(cj_begin) = 0 Then
+                    MyString_ = "00"
+                    value = value + MyString_
+
+                Else
+                    If Rsr232_read_buffe_show(cj_begin) > 9 Then
+                        MyString_ = Hex(Rsr232_read_buffe_show(cj_begin))
+                        value = value + MyString_
+                    Else
+                        MyString_ = Hex(Rsr232_read_buffe_show(cj_begin))
+                        value = value + "0" + MyString_
+                    End If
+
+                End If
+            Next
+
+            ' The frequency is four BCD bytes, lowest byte first. For example, 00 25 46 43 gives
+            ' "43462500", shown as "434.62500". Transmit uses the next four bytes.
+            MyString_show1 = value.ToString.Substring(6, 2) + value.ToString.Substring(4, 2) + value.ToString.Substring(2, 2) + value.ToString.Substring(0, 2)
+            MyString_ = MyString_show1.ToString.Substring(0, 3)
+            MyString_show2 = MyString_show1.ToString.Substring(3, 5)
+            MyString_show1 = MyString_ + "." + MyString_show2
+
+            MyString_show2 = value.ToString.Substring(14, 2) + value.ToString.Substring(12, 2) + value.ToString.Substring(10, 2) + value.ToString.Substring(8, 2)
+            MyString_ = MyString_show2.ToString.Substring(0, 3)
+            MyString_show2 = MyString_show2.ToString.Substring(3, 5)
+            MyString_show2 = MyString_ + "." + MyString_show2
+            信道表DataGridView.Item("接收频率", Channel_count_show - 1).Value = MyString_show1
+            信道表DataGridView.Item("发射频率", Channel_count_show - 1).Value = MyString_show2
+        End If
+
+
+    End Sub
+
+    Public Sub Channle_f_option_show(ByVal Rsr232_read_buffe_show, ByVal Channel_count_show)
+        Dim i As Integer
+        Dim b As Integer
+        Dim h As Byte
+        Dim d As Integer
+        Dim MyString_show2 As String = "OFF"
+        If Channel_count_show = 0 Then Exit Sub '检查是否存在接收的频率
+        ' Relies on Channel_f_show having filled this row first. An empty receive frequency means
+        ' the channel is skipped.
+        If 信道表DataGridView.Item("接收频率", Channel_count_show - 1).Value = "" Then Exit Sub
+        'qt/dt解码
+        If 255 = Rsr232_read_buffe_show(12 + (Channel_count_show Mod 4) * 16) Then
+            信道表DataGridView.Item("QTDQT解码", Channel_count_show - 1).Value = "OFF"
+        Else
+            ' The tone word is high*256+low. With Option Strict off, the String operand is added
+            ' numerically.
+            b = Rsr232_read_buffe_show(13 + (Channel_count_show Mod 4) * 16) * 256 + Rsr232_read_buffe_show(12 + (Channel_count_show Mod 4) * 16).ToString
+            h = Rsr232_read_buffe_show(13 + (Channel_count_show Mod 4) * 16) And &HFE
+            If h = 40 Then
+                ' The nine low bits become three octal digits. For example, low 0x13 with high
+                ' 0x28 gives b=0x2813, shown as "D023N".
+                d = CDbl(b And &H1C0) / 64
+                i = CDbl(b And &H38) / 8
+                b = b And &H7
+                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "N"
+            ElseIf h = 168 Then
+                d = CDbl(b And &H1C0) / 64
+                i = CDbl(b And &H38) / 8
+                b = b And &H7
+                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "I"
+            Else
+                ' Any other value is a tone in tenths. 885 becomes "88.5" and 1318 becomes
+                ' "131.8".
+                MyString_show2 = b
+                If MyString_show2.Length = 3 Then
+                    MyString_show2 = MyString_show2.Substring(0, 2) + "." + MyString_show2.Substring(2, 1)
+                Else
+                    MyString_show2 = MyString_show2.Substring(0, 3) + "." + MyString_show2.Substring(3, 1)
+                End If
+            End If
+            信道表DataGridView.Item("QTDQT解码", Channel_count_show - 1).Value = MyString_show2
+        End If
+
+
+        'qt/dt解码1
+
+        If 255 = Rsr232_read_buffe_show(14 + (Channel_count_show Mod 4) * 16) Then
+            信道表DataGridView.Item("QTDQT解码1", Channel_count_show - 1).Value = "OFF"
+        Else
+            ' Same decoding as above, for the second code pair at bytes 14 and 15.
+            b = Rsr232_read_buffe_show(15 + (Channel_count_show Mod 4) * 16) * 256 + Rsr232_read_buffe_show(14 + (Channel_count_show Mod 4) * 16).ToString
+            h = Rsr232_read_buffe_show(15 + (Channel_count_show Mod 4) * 16) And &HFE
+            If h = 40 Then
+                d = CDbl(b And &H1C0) / 64
+                i = CDbl(b And &H38) / 8
+                b = b And &H7
+                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "N"
+            ElseIf h = 168 Then
+                d = CDbl(b And &H1C0) / 64
+                i = CDbl(b And &H38) / 8
+                b = b And &H7
+                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "I"
+            Else
+                MyString_show2 = b
+                If MyString_show2.Length = 3 Then
+                    MyString_show2 = MyString_show2.Substring(0, 2) + "." + MyString_show2.Substring(2, 1)
+                Else
+                    MyString_show2 = MyString_show2.Substring(0, 3) + "." + MyString_show2.Substring(3, 1)
+                End If
+            End If
+            信道表DataGridView.Item("QTDQT解码1", Channel_count_show - 1).Value = MyString_show2
+        End If
+
+
+        '繁忙禁发
+        Dim cc_show1 As Object
+        ' Bit 0x20 of record byte 13 set selects Items(0) for busy lockout. Clear selects
+        ' Items(1).
+        cc_show1 = Rsr232_read_buffe_show(17 + (Channel_count_show Mod 4) * 16) And &H20
+        If cc_show1 = 32 Then
+            信道表DataGridView.Item("繁忙禁发", Channel_count_show - 1).Value = 繁忙禁发.Items(0)
+        ElseIf cc_show1 = 0 Then
+            信道表DataGridView.Item("繁忙禁发", Channel_count_show - 1).Value = 繁忙禁发.Items(1)
+        End If
+
+        '宽窄
+        Dim cc_show2 As Object
+        ' Bit 0x10 of the same byte selects the bandwidth item in the same way.
+        cc_show2 = Rsr232_read_buffe_show(17 + (Channel_count_show Mod 4) * 16) And &H10
+        If cc_show2 = 16 Then
+            信道表DataGridView.Item("宽窄", Channel_count_show - 1).Value = 宽窄.Items(0)
+        ElseIf cc_show2 = 0 Then
+            信道表DataGridView.Item("宽窄", Channel_count_show - 1).Value = 宽窄.Items(1)
+        End If
+    End Sub
+
+#End Region
+#Region "==============菜单项========================================================================================================================================"
+    ''' <summary>
+    ''' Channel_count persists between calls. It is bumped before key setup, voice prompt and
+    ''' power-on tone, so each of these reads a different slot. Power saving, squelch and timeout
+    ''' share the tone's slot.
+    ''' </summary>
+    Public Sub Option_show(ByVal Rsr232_read_buffe)
+
+        ' A value not listed in a Select leaves that setting untouched.
+        Channel_count = Channel_count + 1
+
+        '键设定
+        Select Case Rsr232_read_buffe(18 + (Channel_count Mod 4) * 16)
+            Case 6
+                Delegete_Set_Option("Read", "键设定", ComboBox2.Items(0))
+            Case 8
+                Delegete_Set_Option("Read", "键设定", ComboBox2.Items(1))
+        End Select
+        '语音通知
+        Channel_count = Channel_count + 1
+        Select Case Rsr232_read_buffe(19 + (Channel_count Mod 4) * 16)
+            Case 0
+                Delegete_Set_Option("Read", "语音通知", ComboBox1.Items(0))
+            Case 1
+                Delegete_Set_Option("Read", "语音通知", ComboBox1.Items(1))
+            Case 2
+                Delegete_Set_Option("Read", "语音通知", ComboBox1.Items(2))
+        End Select
+
+        '开机提示音
+        Channel_count = Channel_count + 1
+        ' The squelch and timeout bytes are used directly as ComboBox indexes below. A byte at or
+        ' above Items.Count throws ArgumentOutOfRangeException.
+        Select Case Rsr232_read_buffe(10 + (Channel_count Mod 4) * 16)
+            Case 1
+                Delegete_Set_Option("Read", "开机提示音", 开机提示音ComboBox.Items(1))
+            Case 0
+                Delegete_Set_Option("Read", "开机提示音", 开机提示音ComboBox.Items(0))
+        End Select
+
+        '省电功能
+        Select Case Rsr232_read_buffe(9 + (Channel_count Mod 4) * 16)
+            Case 0
+                Delegete_Set_Option("Read", "省电功能", 省电功能ComboBox.Items(0))
+            Case 1
+                Delegete_Set_Option("Read", "省电功能", 省电功能ComboBox.Items(1))
+        End Select
+
+        '静噪级别
+        Delegete_Set_Option("Read", "静噪级别", 静噪级别ComboBox.Items(Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16)))
+        '发射限时
+        Delegete_Set_Option("Read", "发射限时", 发射限时ComboBox.Items(Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16)))
+    End Sub
+#End Region
+End Class
