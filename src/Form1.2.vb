@@ -64,7 +64,7 @@ Partial Public Class Form1
      
     End Sub
 
-    Private Sub 退出Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 退出Button.Click
+    Private Sub 退出Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 退出Button.Click, 退出XToolStripMenuItem.Click
         If 语言模式中文ToolStripMenuItem.Checked = True Then
             If (MsgBox("是否要退出TG-360程序", MsgBoxStyle.YesNo, "TG-360写频软件") = MsgBoxResult.Yes) Then
                 SerialPort1.Close()
@@ -88,7 +88,7 @@ Partial Public Class Form1
         e.Graphics.DrawString((e.RowIndex + 1).ToString(), 信道表DataGridView.DefaultCellStyle.Font, w, e.RowBounds.Location.X + 12, e.RowBounds.Location.Y + 5)
     End Sub
 
-    Private Sub 读频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频Button.Click
+    Private Sub 读频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频Button.Click, 从对讲机读取数据RToolStripMenuItem.Click, ToolStripButton10.Click
         Dim temp1 As String
         Dim temp2 As String
         If 语言模式中文ToolStripMenuItem.Checked = True Then
@@ -142,7 +142,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub 写频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写频Button.Click
+    Private Sub 写频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写频Button.Click, 向对讲机写入数据WToolStripMenuItem.Click, ToolStripButton11.Click
         If 语言模式中文ToolStripMenuItem.Checked = True Then
             Temp1 = "确定进行写频操作"
             temp2 = "写频操作提示框"
@@ -210,6 +210,147 @@ Partial Public Class Form1
         Buffer(6) = &H4D
 
         SerialPort1.Write(Buffer, 0, 7)
+    End Sub
+
+    ''' <summary>
+    ''' Asks for the 64-byte block at Rsr232_page_add, Rsr232_add; state 3 reads the 68-byte answer.
+    ''' </summary>
+    Public Sub Rsr232_write_add()
+        Dim Buffer() As Byte
+        ReDim Buffer(3)
+
+        Buffer(0) = &H52 '读命令
+        Buffer(1) = Rsr232_page_add
+        Buffer(2) = Rsr232_add
+        Buffer(3) = &H40 '读64字节
+
+        SerialPort1.Write(Buffer, 0, 4)
+    End Sub
+
+    ''' <summary>
+    ''' Sends one 16-byte block: &H57, page, address, &H10, then the bytes Rsr232_Write_data builds.
+    ''' </summary>
+    Public Sub Rsr232_Write(ByVal name As String, ByVal page As Integer, ByVal address As Integer)
+        Dim Buffer() As Byte
+        ReDim Buffer(19)
+
+        Buffer(0) = &H57 '写命令
+        Buffer(1) = page
+        Buffer(2) = address
+        Buffer(3) = &H10 '写16字节
+        Rsr232_Write_data(name, page, address).CopyTo(Buffer, 4)
+
+        SerialPort1.Write(Buffer, 0, 20)
+    End Sub
+
+    ''' <summary>
+    ''' The inverse of Channel_f_show, Channle_f_option_show, Option_show and the offset bits of
+    ''' state 3: "channel" is the record of channel page*16 + address\16 (grid row one less),
+    ''' "set_option" the option bytes of page 1. Every byte that nothing reads stays &HFF.
+    ''' </summary>
+    Public Function Rsr232_Write_data(ByVal name As String, ByVal page As Integer, ByVal address As Integer) As Byte()
+        Dim Buffer(15) As Byte
+        Dim k As Integer
+        For k = 0 To 15
+            Buffer(k) = &HFF
+        Next
+        Select Case name
+            Case "channel"
+                Dim Row As DataGridViewRow = 信道表DataGridView.Rows(page * 16 + address \ 16 - 1)
+                If Row.Cells("接收频率").Value & "" = "" Then Return Buffer '空信道
+                '接收、发射频率: 8位BCD码，低字节在前
+                Dim Rx As String = Format(CLng(Val(Row.Cells("接收频率").Value & "") * 100000), "00000000")
+                Dim Tx As String = Format(CLng(Val(Row.Cells("发射频率").Value & "") * 100000), "00000000")
+                For k = 0 To 3
+                    Buffer(k) = CByte("&H" + Rx.Substring(6 - k * 2, 2))
+                    Buffer(4 + k) = CByte("&H" + Tx.Substring(6 - k * 2, 2))
+                Next
+                QTDQT_code(Row.Cells("QTDQT解码").Value & "", Buffer, 8)
+                QTDQT_code(Row.Cells("QTDQT解码1").Value & "", Buffer, 10)
+                '繁忙禁发 &H20，宽窄 &H10
+                Buffer(13) = &HCF
+                If 单元格选项(Row.Cells("繁忙禁发")) = 0 Then Buffer(13) = Buffer(13) Or &H20
+                If 单元格选项(Row.Cells("宽窄")) = 0 Then Buffer(13) = Buffer(13) Or &H10
+            Case "set_option"
+                If page <> 1 Then Return Buffer
+                Select Case address
+                    Case &H10 '键设定 &H11E
+                        Select Case ComboBox2.SelectedIndex
+                            Case 0
+                                Buffer(&HE) = 6
+                            Case 1
+                                Buffer(&HE) = 8
+                        End Select
+                    Case &H20 '语音通知 &H12F
+                        If ComboBox1.SelectedIndex >= 0 Then Buffer(&HF) = ComboBox1.SelectedIndex
+                    Case &H30 '发射限时 &H130，静噪级别 &H134，省电功能 &H135，开机提示音 &H136
+                        If 发射限时ComboBox.SelectedIndex >= 0 Then Buffer(0) = 发射限时ComboBox.SelectedIndex
+                        If 静噪级别ComboBox.SelectedIndex >= 0 Then Buffer(4) = 静噪级别ComboBox.SelectedIndex
+                        If 省电功能ComboBox.SelectedIndex >= 0 Then Buffer(5) = 省电功能ComboBox.SelectedIndex
+                        If 开机提示音ComboBox.SelectedIndex >= 0 Then Buffer(6) = 开机提示音ComboBox.SelectedIndex
+                    Case &H70 '频率偏移: &H17C/&H17D 有值，&H17E/&H17F 为 Items(0)
+                        For k = 12 To 15
+                            Buffer(k) = 0
+                        Next
+                        For k = 0 To 15
+                            Select Case 单元格选项(信道表DataGridView.Item("频率偏移", k))
+                                Case 0
+                                    Buffer(12 + k \ 8) = Buffer(12 + k \ 8) Or (1 << (k Mod 8))
+                                    Buffer(14 + k \ 8) = Buffer(14 + k \ 8) Or (1 << (k Mod 8))
+                                Case 1
+                                    Buffer(12 + k \ 8) = Buffer(12 + k \ 8) Or (1 << (k Mod 8))
+                            End Select
+                        Next
+                End Select
+        End Select
+        Return Buffer
+    End Function
+
+    ''' <summary>
+    ''' Writes a QT/DQT text as Channle_f_option_show decodes it, low byte first: "OFF" leaves &HFF,
+    ''' "Dxyz" is octal xyz with &H28 (N) or &HA8 (I) in the high byte, a tone is its value in tenths.
+    ''' </summary>
+    Private Sub QTDQT_code(ByVal Text As String, ByVal Buffer() As Byte, ByVal Index As Integer)
+        Dim b As Integer
+        If Text = "" Or Text = "OFF" Then Exit Sub
+        If Text.StartsWith("D") Then
+            b = Convert.ToInt32(Text.Substring(1, 3), 8)
+            If Text.EndsWith("N") Then
+                b = b Or &H2800
+            Else
+                b = b Or &HA800
+            End If
+        Else
+            b = CInt(Val(Text) * 10)
+        End If
+        Buffer(Index) = b And &HFF
+        Buffer(Index + 1) = b >> 8
+    End Sub
+
+    ''' <summary>
+    ''' Shows the transfer's progress and, once a read or write has ended, gives the buttons back.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ProgressBar1.Value = Math.Min(Jian_duo_show_value, ProgressBar1.Maximum)
+        If Rsr232_read_write_end_BJ = True Then
+            Rsr232_read_write_end_BJ = False
+            读频Button.Enabled = True
+            写频Button.Enabled = True
+            取消Button.Enabled = False
+        End If
+    End Sub
+
+    Private Sub 取消Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 取消Button.Click
+        SerialPort1.Close()
+        Rsr232_status = 0
+        Rsr232_page_add = 0
+        Rsr232_add = 0
+        Rsr232_read_js = 1
+        Jian_duo_show_value = 0
+        ProgressBar1.Value = 0
+        读频Button.Enabled = True
+        写频Button.Enabled = True
+        取消Button.Enabled = False
     End Sub
 
     Private Sub 机型选择ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 机型选择ComboBox.SelectedIndexChanged

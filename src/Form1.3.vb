@@ -211,5 +211,101 @@ Partial Public Class Form1
         '发射限时
         Delegete_Set_Option("Read", "发射限时", 发射限时ComboBox.Items(Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16)))
     End Sub
+
+    Dim 文件名 As String = ""   '最近打开或保存的文件
+    Const 文件类型 As String = "*.txt|*.txt|*.*|*.*"
+
+    Private Sub 新建ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新建ToolStripMenuItem1.Click, ToolStripButton4.Click
+        For Each Row As DataGridViewRow In 信道表DataGridView.Rows
+            For Each Cell As DataGridViewCell In Row.Cells
+                Cell.Value = Nothing
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A file is plain text: a line for each of the 16 rows with its seven cells, 繁忙禁发, 宽窄 and
+    ''' 频率偏移 as the item's index, then a line with the selected index of each option list.
+    ''' </summary>
+    Private Sub 打开OToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打开OToolStripMenuItem.Click, ToolStripButton7.Click
+        Dim Row As Integer
+        Dim c As Integer
+        OpenFileDialog1.Filter = 文件类型
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        文件名 = OpenFileDialog1.FileName
+        Dim Lines() As String = IO.File.ReadAllLines(文件名)
+        For Row = 0 To 15
+            Dim Cells() As String = Lines(Row).Split(",")
+            For c = 0 To 6
+                If c >= 4 Then
+                    单元格选项(信道表DataGridView.Item(c, Row), If(Cells(c) = "", -1, CInt(Cells(c))))
+                ElseIf Cells(c) = "" Then
+                    信道表DataGridView.Item(c, Row).Value = Nothing
+                Else
+                    信道表DataGridView.Item(c, Row).Value = Cells(c)
+                End If
+            Next
+        Next
+        Dim Options() As String = Lines(16).Split(",")
+        For c = 0 To 5
+            选项列表()(c).SelectedIndex = Options(c)
+        Next
+    End Sub
+
+    Private Sub 另存为AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 另存为AToolStripMenuItem.Click
+        SaveFileDialog1.Filter = 文件类型
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            文件名 = SaveFileDialog1.FileName
+            保存文件()
+        End If
+    End Sub
+
+    Private Sub 保存SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 保存SToolStripMenuItem.Click, ToolStripButton8.Click
+        If 文件名 = "" Then
+            另存为AToolStripMenuItem_Click(sender, e)
+        Else
+            保存文件()
+        End If
+    End Sub
+
+    Private Sub 保存文件()
+        Dim Lines(16) As String
+        Dim Cells(6) As String
+        Dim c As Integer
+        For Each Row As DataGridViewRow In 信道表DataGridView.Rows
+            For c = 0 To 6
+                If c < 4 Then
+                    Cells(c) = Row.Cells(c).Value & ""
+                ElseIf 单元格选项(Row.Cells(c)) < 0 Then
+                    Cells(c) = ""
+                Else
+                    Cells(c) = 单元格选项(Row.Cells(c))
+                End If
+            Next
+            Lines(Row.Index) = String.Join(",", Cells)
+        Next
+        Lines(16) = String.Join(",", Array.ConvertAll(选项列表(), Function(Box) Box.SelectedIndex.ToString()))
+        IO.File.WriteAllLines(文件名, Lines)
+    End Sub
+
+    Private Sub 可选功能ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 可选功能ToolStripMenuItem.Click
+        可选功能.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The key setting is the main window's ComboBox2: the item opens its list.
+    ''' </summary>
+    Private Sub 键设定KToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 键设定KToolStripMenuItem1.Click
+        ComboBox2.Focus()
+        ComboBox2.DroppedDown = True
+    End Sub
+
+    Private Sub 更改频率范围ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 更改频率范围ToolStripMenuItem1.Click
+        更改频率范围.ShowDialog()
+    End Sub
+
+    Private Sub 关于KGP55DAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关于KGP55DAToolStripMenuItem.Click
+        关于KGP55D.ShowDialog()
+    End Sub
 #End Region
 End Class
