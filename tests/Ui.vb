@@ -11,8 +11,6 @@ Imports Program = _3107写频软件_XP_.My.MyProject
 ''' window's own modal loop.
 ''' </summary>
 Module Ui
-    Private ReadOnly Handled As New List(Of Form)
-
     ''' <summary>
     ''' Opens a new main window in Chinese, as the program starts. Default instances belong to the
     ''' calling thread, so each test starts its own.
@@ -41,19 +39,14 @@ Module Ui
 
     Sub Later(ByVal ParamArray Steps() As Action(Of Form))
         Dim Queue As New Queue(Of Action(Of Form))(Steps)
+        Dim Seen As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(Open) Open.Visible).ToList()
         Dim Clock As New Timer With {.Interval = 100}
-        For Each Open As Form In Application.OpenForms
-            If Not Handled.Contains(Open) Then Handled.Add(Open)
-        Next
         AddHandler Clock.Tick, Sub()
-                                   For Each Open As Form In Application.OpenForms
-                                       If Not Handled.Contains(Open) AndAlso Open.Visible Then
-                                           Handled.Add(Open)
-                                           If Queue.Count = 1 Then Clock.Stop()
-                                           Queue.Dequeue()(Open)
-                                           Exit For
-                                       End If
-                                   Next
+                                   Dim Shown = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(Open) Open.Visible AndAlso Not Seen.Contains(Open))
+                                   If Shown Is Nothing Then Exit Sub
+                                   Seen.Add(Shown)
+                                   If Queue.Count = 1 Then Clock.Stop()
+                                   Queue.Dequeue()(Shown)
                                End Sub
         Clock.Start()
     End Sub
