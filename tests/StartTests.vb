@@ -34,6 +34,7 @@ Public Class StartTests
     Public Sub ChannelTable_EnterMovesOnAndLeavingClearsTheSelection()
         Dim Main = Start()
         Main.Activate()
+        WaitFor(Function() Form.ActiveForm Is Main)
         Main.信道表DataGridView.Focus()
         Main.信道表DataGridView.CurrentCell = Main.信道表DataGridView.Item(0, 0)
         Dim Message = Windows.Forms.Message.Create(Main.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
