@@ -59,11 +59,14 @@ Partial Public Class Form1
     Dim Cell_save(15, 2) As Integer  '繁忙禁发、宽窄、频率偏移单元格保存
 
     ''' <summary>
-    ''' Keeps the index of every choice on show, so that it can be shown again in the other language.
+    ''' Ends the grid's edit, as Mono's list column cannot be refilled while one of its cells is
+    ''' edited with no value, then keeps the index of every choice on show, so that it can be shown
+    ''' again in the other language.
     ''' </summary>
     Private Sub 界面切换前的数据保存()
         Dim Row As Integer
         Dim c As Integer
+        信道表DataGridView.EndEdit()
         power_save = 发射限时ComboBox.SelectedIndex
         voice_save = 静噪级别ComboBox.SelectedIndex
         busy_save = 开机提示音ComboBox.SelectedIndex

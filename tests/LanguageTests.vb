@@ -30,4 +30,19 @@ Public Class LanguageTests
         Assert.Equal(Title, Main.Text)
         Assert.Equal("中文", Main.语言模式.Text)
     End Sub
+
+    <Fact>
+    Public Sub Switching_WhileAnEmptyListCellIsEdited_KeepsRunning()
+        Dim Main = Start()
+        Main.信道表DataGridView.Focus()
+        Main.信道表DataGridView.CurrentCell = Main.信道表DataGridView.Item(2, 0)
+        Main.信道表DataGridView.BeginEdit(True)
+        Assert.True(Main.信道表DataGridView.IsCurrentCellInEditMode)
+
+        Main.EnglishToolStripMenuItem.PerformClick()
+        Assert.Equal({"H", "L"}, Main.繁忙禁发.Items.Cast(Of Object))
+        Main.信道表DataGridView.BeginEdit(True)
+        Main.中文ToolStripMenuItem.PerformClick()
+        Assert.Equal({"高", "低"}, Main.繁忙禁发.Items.Cast(Of Object))
+    End Sub
 End Class

@@ -26,8 +26,12 @@ Module Ui
         Return Main
     End Function
 
-    ''' <summary>Fills grid row Row with cells in column order.</summary>
+    ''' <summary>
+    ''' Fills grid row Row with cells in column order, as typed: the grid's edit ends first, since under
+    ''' Mono a value set into the cell being edited is not shown and is overwritten when the edit ends.
+    ''' </summary>
     Sub FillRow(ByVal Main As Form1, ByVal Row As Integer, ByVal ParamArray Cells() As Object)
+        Main.信道表DataGridView.EndEdit()
         For c As Integer = 0 To Cells.Length - 1
             Main.信道表DataGridView.Item(c, Row).Value = Cells(c)
         Next
