@@ -372,6 +372,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+        ' The port raises this on its own thread; the grid and message boxes below belong to the
+        ' window's thread, so the handler runs there through Invoke.
+        If Me.InvokeRequired Then
+            Me.Invoke(New System.IO.Ports.SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived), sender, e)
+            Exit Sub
+        End If
         ' Sized from Rsr232_read_js as it stands when the event fires, so each state must set
         ' Rsr232_read_js before the Write that prompts the next reply. Dim (n) gives n + 1
         ' elements, so the buffer always has one slot more than the read below fills.
@@ -409,13 +415,14 @@ Partial Public Class Form1
         Send_add_p90_buffer(10) = &H33
         Send_add_p90_buffer(11) = &H50
 
+        ' A reply can arrive over several events: wait until all Rsr232_read_js bytes are in.
+        If SerialPort1.BytesToRead < Rsr232_read_js Then Exit Sub
         ' Counts events only after the radio has answered the first 0x06; both buttons reset it to
         ' 0.
         If Rsr232_Start_Flag Then
             Jian_duo_show_value = Jian_duo_show_value + 1
         End If
-        ' Read returns up to Rsr232_read_js + 1 bytes, as many as are already buffered; entries it
-        ' does not fill stay 0.
+        ' Read returns up to Rsr232_read_js + 1 bytes, as many as are buffered, so the whole reply.
         SerialPort1.Read(Read_Buffer, 0, Rsr232_read_js + 1)
         Select Case Rsr232_status
             Case 0

@@ -189,8 +189,8 @@ Partial Public Class Form1
 
         '开机提示音
         Channel_count = Channel_count + 1
-        ' The squelch and timeout bytes are used directly as ComboBox indexes below. A byte at or
-        ' above Items.Count throws ArgumentOutOfRangeException.
+        ' The squelch and timeout bytes are used directly as ComboBox indexes below; a byte at or
+        ' above Items.Count, such as an unset &HFF, leaves the setting untouched.
         Select Case Rsr232_read_buffe(10 + (Channel_count Mod 4) * 16)
             Case 1
                 Delegete_Set_Option("Read", "开机提示音", 开机提示音ComboBox.Items(1))
@@ -207,9 +207,9 @@ Partial Public Class Form1
         End Select
 
         '静噪级别
-        Delegete_Set_Option("Read", "静噪级别", 静噪级别ComboBox.Items(Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16)))
+        If Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16) < 静噪级别ComboBox.Items.Count Then Delegete_Set_Option("Read", "静噪级别", 静噪级别ComboBox.Items(Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16)))
         '发射限时
-        Delegete_Set_Option("Read", "发射限时", 发射限时ComboBox.Items(Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16)))
+        If Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16) < 发射限时ComboBox.Items.Count Then Delegete_Set_Option("Read", "发射限时", 发射限时ComboBox.Items(Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16)))
     End Sub
 
     Dim 文件名 As String = ""   '最近打开或保存的文件

@@ -56,6 +56,10 @@ Public Class RadioTests
         SetField(Main, "Channel_count", 16)
         Main.Option_show(Answer)
         Assert.Equal(Chosen, Boxes.Select(Function(Box) Box.SelectedIndex))
+        ' A radio whose option bytes are still &HFF leaves every choice as it is.
+        SetField(Main, "Channel_count", 16)
+        Main.Option_show(Enumerable.Repeat(CByte(&HFF), 68).ToArray())
+        Assert.Equal(Chosen, Boxes.Select(Function(Box) Box.SelectedIndex))
         Main.ComboBox2.SelectedIndex = 0
         Assert.Equal(6, Main.Rsr232_Write_data("set_option", 1, &H10)(&HE))
     End Sub
