@@ -86,6 +86,7 @@ Partial Public Class Form1
         Dim w As Brush = New SolidBrush(信道表DataGridView.RowHeadersDefaultCellStyle.ForeColor)
         ' Rows are numbered from 1 in the header: row index 0 shows "1".
         e.Graphics.DrawString((e.RowIndex + 1).ToString(), 信道表DataGridView.DefaultCellStyle.Font, w, e.RowBounds.Location.X + 12, e.RowBounds.Location.Y + 5)
+        w.Dispose()
     End Sub
 
     Private Sub 读频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频Button.Click, 从对讲机读取数据RToolStripMenuItem.Click, ToolStripButton10.Click

@@ -252,20 +252,21 @@ Partial Public Class Form1
             ' WParam holds only the key code, so Enter with Shift or Ctrl also matches.
             If (msg.WParam.ToInt32() = Keys.Enter) Then
                 '按下回车键启用，Tab代表Tab搜键
-                SendKeys.Send("{Tab} ")
+                SendKeys.Send("{Tab}")
                 Return True
             Else
                 ' Other keys keep their normal handling.
                 Return MyBase.ProcessCmdKey(msg, keyData)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Public Delegate Sub Set_combobox_delegete(ByVal Com_Set_option As String, ByVal name As String, ByVal text As String)
 
     ''' <summary>
-    ''' With "Read" puts text into the option list that name names. DataReceived runs on the port's
-    ''' thread, so a call from there goes to the window's thread through Invoke.
+    ''' With "Read" puts text into the option list that name names. A call from another thread goes
+    ''' to the window's thread through Invoke.
     ''' </summary>
     Public Sub Delegete_Set_Option(ByVal Com_Set_option As String, ByVal name As String, ByVal text As String)
         If Me.InvokeRequired Then

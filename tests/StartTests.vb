@@ -35,6 +35,7 @@ Public Class StartTests
         Dim Main = Start()
         Main.Activate()
         WaitFor(Function() Form.ActiveForm Is Main)
+        FillRow(Main, 0, "434.62500", "435.12500")
         Main.信道表DataGridView.Focus()
         Main.信道表DataGridView.CurrentCell = Main.信道表DataGridView.Item(0, 0)
         Dim Message = Windows.Forms.Message.Create(Main.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
@@ -45,5 +46,7 @@ Public Class StartTests
         Main.退出Button.Focus()
         WaitFor(Function() Main.信道表DataGridView.SelectedCells.Count = 0)
         Assert.Equal(0, Main.信道表DataGridView.SelectedCells.Count)
+        ' Enter only moves on: nothing is typed into the next cell.
+        Assert.Equal("435.12500", Main.信道表DataGridView.Item(1, 0).Value)
     End Sub
 End Class
