@@ -61,7 +61,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Public Sub Channle_f_option_show(ByVal Rsr232_read_buffe_show, ByVal Channel_count_show)
+    Public Sub Channel_f_option_show(ByVal Rsr232_read_buffe_show, ByVal Channel_count_show)
         Dim i As Integer
         Dim b As Integer
         Dim h As Byte
@@ -172,19 +172,19 @@ Partial Public Class Form1
         '键设定
         Select Case Rsr232_read_buffe(18 + (Channel_count Mod 4) * 16)
             Case 6
-                Delegete_Set_Option("Read", "键设定", ComboBox2.Items(0))
+                Delegate_Set_Option("Read", "键设定", ComboBox2.Items(0))
             Case 8
-                Delegete_Set_Option("Read", "键设定", ComboBox2.Items(1))
+                Delegate_Set_Option("Read", "键设定", ComboBox2.Items(1))
         End Select
         '语音通知
         Channel_count = Channel_count + 1
         Select Case Rsr232_read_buffe(19 + (Channel_count Mod 4) * 16)
             Case 0
-                Delegete_Set_Option("Read", "语音通知", ComboBox1.Items(0))
+                Delegate_Set_Option("Read", "语音通知", ComboBox1.Items(0))
             Case 1
-                Delegete_Set_Option("Read", "语音通知", ComboBox1.Items(1))
+                Delegate_Set_Option("Read", "语音通知", ComboBox1.Items(1))
             Case 2
-                Delegete_Set_Option("Read", "语音通知", ComboBox1.Items(2))
+                Delegate_Set_Option("Read", "语音通知", ComboBox1.Items(2))
         End Select
 
         '开机提示音
@@ -193,23 +193,23 @@ Partial Public Class Form1
         ' above Items.Count, such as an unset &HFF, leaves the setting untouched.
         Select Case Rsr232_read_buffe(10 + (Channel_count Mod 4) * 16)
             Case 1
-                Delegete_Set_Option("Read", "开机提示音", 开机提示音ComboBox.Items(1))
+                Delegate_Set_Option("Read", "开机提示音", 开机提示音ComboBox.Items(1))
             Case 0
-                Delegete_Set_Option("Read", "开机提示音", 开机提示音ComboBox.Items(0))
+                Delegate_Set_Option("Read", "开机提示音", 开机提示音ComboBox.Items(0))
         End Select
 
         '省电功能
         Select Case Rsr232_read_buffe(9 + (Channel_count Mod 4) * 16)
             Case 0
-                Delegete_Set_Option("Read", "省电功能", 省电功能ComboBox.Items(0))
+                Delegate_Set_Option("Read", "省电功能", 省电功能ComboBox.Items(0))
             Case 1
-                Delegete_Set_Option("Read", "省电功能", 省电功能ComboBox.Items(1))
+                Delegate_Set_Option("Read", "省电功能", 省电功能ComboBox.Items(1))
         End Select
 
         '静噪级别
-        If Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16) < 静噪级别ComboBox.Items.Count Then Delegete_Set_Option("Read", "静噪级别", 静噪级别ComboBox.Items(Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16)))
+        If Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16) < 静噪级别ComboBox.Items.Count Then Delegate_Set_Option("Read", "静噪级别", 静噪级别ComboBox.Items(Rsr232_read_buffe(8 + (Channel_count Mod 4) * 16)))
         '发射限时
-        If Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16) < 发射限时ComboBox.Items.Count Then Delegete_Set_Option("Read", "发射限时", 发射限时ComboBox.Items(Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16)))
+        If Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16) < 发射限时ComboBox.Items.Count Then Delegate_Set_Option("Read", "发射限时", 发射限时ComboBox.Items(Rsr232_read_buffe(4 + (Channel_count Mod 4) * 16)))
     End Sub
 
     Dim 文件名 As String = ""   '最近打开或保存的文件

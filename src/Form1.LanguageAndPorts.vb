@@ -29,7 +29,7 @@ Partial Public Class Form1
 
         '更改整一列表头的方法
         信道表DataGridView.TopLeftHeaderCell.Value = "CH"
-        界面切换一些值的保存()
+        界面切换后的数据恢复()
 
     End Sub
 
@@ -50,7 +50,7 @@ Partial Public Class Form1
         频率偏移.Items.AddRange(New Object() {"是", "否"})
 
         信道表DataGridView.TopLeftHeaderCell.Value = "信道"
-        界面切换一些值的保存()
+        界面切换后的数据恢复()
 
     End Sub
 
@@ -67,9 +67,9 @@ Partial Public Class Form1
         Dim Row As Integer
         Dim c As Integer
         信道表DataGridView.EndEdit()
-        power_save = 发射限时ComboBox.SelectedIndex
-        voice_save = 静噪级别ComboBox.SelectedIndex
-        busy_save = 开机提示音ComboBox.SelectedIndex
+        time_limit_save = 发射限时ComboBox.SelectedIndex
+        squelch_save = 静噪级别ComboBox.SelectedIndex
+        tone_save = 开机提示音ComboBox.SelectedIndex
         saving_save = 省电功能ComboBox.SelectedIndex
         prompt_save = ComboBox1.SelectedIndex
         Key_save = ComboBox2.SelectedIndex
@@ -123,12 +123,12 @@ Partial Public Class Form1
     ''' <summary>
     ''' Shows each kept choice again by its index, in the new language, and rebuilds the title.
     ''' </summary>
-    Private Sub 界面切换一些值的保存()
+    Private Sub 界面切换后的数据恢复()
         Dim Row As Integer
         Dim c As Integer
-        发射限时ComboBox.SelectedIndex = power_save
-        静噪级别ComboBox.SelectedIndex = voice_save
-        开机提示音ComboBox.SelectedIndex = busy_save
+        发射限时ComboBox.SelectedIndex = time_limit_save
+        静噪级别ComboBox.SelectedIndex = squelch_save
+        开机提示音ComboBox.SelectedIndex = tone_save
         省电功能ComboBox.SelectedIndex = saving_save
         ComboBox1.SelectedIndex = prompt_save
         ComboBox2.SelectedIndex = Key_save
@@ -262,15 +262,15 @@ Partial Public Class Form1
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
-    Public Delegate Sub Set_combobox_delegete(ByVal Com_Set_option As String, ByVal name As String, ByVal text As String)
+    Public Delegate Sub Set_combobox_delegate(ByVal Com_Set_option As String, ByVal name As String, ByVal text As String)
 
     ''' <summary>
     ''' With "Read" puts text into the option list that name names. A call from another thread goes
     ''' to the window's thread through Invoke.
     ''' </summary>
-    Public Sub Delegete_Set_Option(ByVal Com_Set_option As String, ByVal name As String, ByVal text As String)
+    Public Sub Delegate_Set_Option(ByVal Com_Set_option As String, ByVal name As String, ByVal text As String)
         If Me.InvokeRequired Then
-            Me.Invoke(New Set_combobox_delegete(AddressOf Delegete_Set_Option), Com_Set_option, name, text)
+            Me.Invoke(New Set_combobox_delegate(AddressOf Delegate_Set_Option), Com_Set_option, name, text)
         ElseIf Com_Set_option = "Read" Then
             Select Case name
                 Case "键设定"

@@ -90,16 +90,16 @@ Partial Public Class Form1
     End Sub
 
     Private Sub 读频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频Button.Click, 从对讲机读取数据RToolStripMenuItem.Click, ToolStripButton10.Click
-        Dim temp1 As String
-        Dim temp2 As String
+        Dim Msg_text As String
+        Dim Msg_title As String
         If 语言模式中文ToolStripMenuItem.Checked = True Then
-            temp1 = "确定进行读频操作"
-            temp2 = "读频操作提示框"
+            Msg_text = "确定进行读频操作"
+            Msg_title = "读频操作提示框"
         Else
-            temp1 = "OK to read frequency operation"
-            temp2 = "read frequency operation prompts box"
+            Msg_text = "OK to read frequency operation"
+            Msg_title = "read frequency operation prompts box"
         End If
-        If (MsgBox(temp1, MsgBoxStyle.YesNo, temp2) = MsgBoxResult.Yes) Then
+        If (MsgBox(Msg_text, MsgBoxStyle.YesNo, Msg_title) = MsgBoxResult.Yes) Then
             Try
                 ' An already open port is reused; if Open fails the buttons stay as they are and
                 ' nothing is sent.
@@ -109,13 +109,13 @@ Partial Public Class Form1
                 End If
             Catch ex As Exception
                 If 语言模式中文ToolStripMenuItem.Checked = True Then
-                    temp1 = "无法打开串口,请检查端口是否被其它程序占用!!!"
-                    temp2 = "示例通讯"
+                    Msg_text = "无法打开串口,请检查端口是否被其它程序占用!!!"
+                    Msg_title = "示例通讯"
                 Else
-                    temp1 = "Can not open serial port, check whether the port is occupied by another program!!!"
-                    temp2 = "Example Radio"
+                    Msg_text = "Can not open serial port, check whether the port is occupied by another program!!!"
+                    Msg_title = "Example Radio"
                 End If
-                MsgBox(temp1, MsgBoxStyle.OkOnly, temp2)
+                MsgBox(Msg_text, MsgBoxStyle.OkOnly, Msg_title)
                 Exit Sub
             End Try
             写频Button.Enabled = False
@@ -133,8 +133,8 @@ Partial Public Class Form1
             SerialPort1.DiscardNull = True
             Rsr232_read_write_end_BJ = False
             Rsr232_Start_Flag = False
-            Jian_duo_show_value = 0
-            Rsr232_com_jian_duo_value = "read_com"
+            Progress_show_value = 0
+            Rsr232_com_name = "read_com"
             Timer1.Enabled = True
             ' The radio's 0x06 reply to this opening sequence moves DataReceived out of state 0.
             Rsr232_Write()
@@ -145,27 +145,27 @@ Partial Public Class Form1
 
     Private Sub 写频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写频Button.Click, 向对讲机写入数据WToolStripMenuItem.Click, ToolStripButton11.Click
         If 语言模式中文ToolStripMenuItem.Checked = True Then
-            Temp1 = "确定进行写频操作"
-            temp2 = "写频操作提示框"
+            Msg_text = "确定进行写频操作"
+            Msg_title = "写频操作提示框"
         Else
-            Temp1 = "OK to write frequency operation,"
-            temp2 = "Write-frequency operation prompts box"
+            Msg_text = "OK to write frequency operation,"
+            Msg_title = "Write-frequency operation prompts box"
         End If
 
-        If (MsgBox(Temp1, MsgBoxStyle.YesNo, temp2) = MsgBoxResult.Yes) Then
+        If (MsgBox(Msg_text, MsgBoxStyle.YesNo, Msg_title) = MsgBoxResult.Yes) Then
             Try
                 If SerialPort1.IsOpen = False Then
                     SerialPort1.Open()
                 End If
             Catch ex As Exception
                 If 语言模式中文ToolStripMenuItem.Checked = True Then
-                    Temp1 = "无法打开串口,请检查端口是否被其它程序占用!!!"
-                    temp2 = "示例通讯"
+                    Msg_text = "无法打开串口,请检查端口是否被其它程序占用!!!"
+                    Msg_title = "示例通讯"
                 Else
-                    Temp1 = "Can not open serial port, check whether the port is occupied by another program!!!"
-                    temp2 = "Example Radio"
+                    Msg_text = "Can not open serial port, check whether the port is occupied by another program!!!"
+                    Msg_title = "Example Radio"
                 End If
-                MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                MsgBox(Msg_text, MsgBoxStyle.OkOnly, Msg_title)
                 Exit Sub
             End Try
             读频Button.Enabled = False
@@ -179,8 +179,8 @@ Partial Public Class Form1
             Rsr232_status = 0
             Rsr232_read_write_end_BJ = False
             Rsr232_Start_Flag = False
-            Jian_duo_show_value = 0
-            Rsr232_com_jian_duo_value = "write_com"
+            Progress_show_value = 0
+            Rsr232_com_name = "write_com"
             SerialPort1.DiscardNull = True
             ' Here the opening sequence goes out before the timer starts; the read button does it
             ' in the other order.
@@ -245,7 +245,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The inverse of Channel_f_show, Channle_f_option_show, Option_show and the offset bits of
+    ''' The inverse of Channel_f_show, Channel_f_option_show, Option_show and the offset bits of
     ''' state 3: "channel" is the record of channel page*16 + address\16 (grid row one less),
     ''' "set_option" the option bytes of page 1. Every byte that nothing reads stays &HFF.
     ''' </summary>
@@ -308,7 +308,7 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Writes a QT/DQT text as Channle_f_option_show decodes it, low byte first: "OFF" leaves &HFF,
+    ''' Writes a QT/DQT text as Channel_f_option_show decodes it, low byte first: "OFF" leaves &HFF,
     ''' "Dxyz" is octal xyz with &H28 (N) or &HA8 (I) in the high byte, a tone is its value in tenths.
     ''' </summary>
     Private Sub QTDQT_code(ByVal Text As String, ByVal Buffer() As Byte, ByVal Index As Integer)
@@ -332,7 +332,7 @@ Partial Public Class Form1
     ''' Shows the transfer's progress and, once a read or write has ended, gives the buttons back.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ProgressBar1.Value = Math.Min(Jian_duo_show_value, ProgressBar1.Maximum)
+        ProgressBar1.Value = Math.Min(Progress_show_value, ProgressBar1.Maximum)
         If Rsr232_read_write_end_BJ = True Then
             Rsr232_read_write_end_BJ = False
             读频Button.Enabled = True
@@ -347,7 +347,7 @@ Partial Public Class Form1
         Rsr232_page_add = 0
         Rsr232_add = 0
         Rsr232_read_js = 1
-        Jian_duo_show_value = 0
+        Progress_show_value = 0
         ProgressBar1.Value = 0
         读频Button.Enabled = True
         写频Button.Enabled = True
@@ -421,7 +421,7 @@ Partial Public Class Form1
         ' Counts events only after the radio has answered the first 0x06; both buttons reset it to
         ' 0.
         If Rsr232_Start_Flag Then
-            Jian_duo_show_value = Jian_duo_show_value + 1
+            Progress_show_value = Progress_show_value + 1
         End If
         ' Read returns up to Rsr232_read_js + 1 bytes, as many as are buffered, so the whole reply.
         SerialPort1.Read(Read_Buffer, 0, Rsr232_read_js + 1)
@@ -511,7 +511,7 @@ Partial Public Class Form1
                                 ' the Integer assignment rounds, so 0x48 gives 4.5, stored as 4.
                                 Channel_count = Read_Buffer(1) * 16 + (Read_Buffer(2) / 16)
                                 Call Channel_f_show(Read_Buffer, Channel_count)
-                                Call Channle_f_option_show(Read_Buffer, Channel_count)
+                                Call Channel_f_option_show(Read_Buffer, Channel_count)
                                 Call Option_show(Read_Buffer)
                             End If
                             If Rsr232_add = 64 Then
@@ -650,16 +650,16 @@ Partial Public Class Form1
                         If Channel_show_true = True Then '开始显示
                             Channel_count = Read_Buffer(1) * 16 + (Read_Buffer(2) / 16)
                             Call Channel_f_show(Read_Buffer, Channel_count)
-                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                            Call Channel_f_option_show(Read_Buffer, Channel_count)
                             Channel_count = Channel_count + 1
                             Call Channel_f_show(Read_Buffer, Channel_count)
-                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                            Call Channel_f_option_show(Read_Buffer, Channel_count)
                             Channel_count = Channel_count + 1
                             Call Channel_f_show(Read_Buffer, Channel_count)
-                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                            Call Channel_f_option_show(Read_Buffer, Channel_count)
                             Channel_count = Channel_count + 1
                             Call Channel_f_show(Read_Buffer, Channel_count)
-                            Call Channle_f_option_show(Read_Buffer, Channel_count)
+                            Call Channel_f_option_show(Read_Buffer, Channel_count)
                         End If
                         ' Back to one-byte replies with nulls dropped before acknowledging, so a
                         ' stray 0x00 is not taken as the radio's answer.
@@ -702,13 +702,13 @@ Partial Public Class Form1
                         SerialPort1.DiscardNull = True
                         SerialPort1.Close()
                         If 语言模式中文ToolStripMenuItem.Checked = True Then
-                            Temp1 = "读频数据传输结束,感谢您对示例通讯产品的支持!!!"
-                            temp2 = "示例通讯"
+                            Msg_text = "读频数据传输结束,感谢您对示例通讯产品的支持!!!"
+                            Msg_title = "示例通讯"
                         Else
-                            Temp1 = "Reading-frequency data transmission over, thank you for your support of Example Radio products!!!"
-                            temp2 = "Example Radio"
+                            Msg_text = "Reading-frequency data transmission over, thank you for your support of Example Radio products!!!"
+                            Msg_title = "Example Radio"
                         End If
-                        MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                        MsgBox(Msg_text, MsgBoxStyle.OkOnly, Msg_title)
                         Rsr232_read_write_end_BJ = True
                     ' Any other first byte leaves page and address unchanged, so this asks for the
                     ' same block again.
@@ -781,13 +781,13 @@ Partial Public Class Form1
                     SerialPort1.Close()
 
                     If 语言模式中文ToolStripMenuItem.Checked = True Then
-                        Temp1 = "写频数据传输结束,感谢您对示例通讯产品的支持!!!"
-                        temp2 = "示例通讯"
+                        Msg_text = "写频数据传输结束,感谢您对示例通讯产品的支持!!!"
+                        Msg_title = "示例通讯"
                     Else
-                        Temp1 = "Write-frequency data transmission over, thank you for your support of Example Radio products!!!"
-                        temp2 = "Example Radio"
+                        Msg_text = "Write-frequency data transmission over, thank you for your support of Example Radio products!!!"
+                        Msg_title = "Example Radio"
                     End If
-                    MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                    MsgBox(Msg_text, MsgBoxStyle.OkOnly, Msg_title)
                     Rsr232_read_write_end_BJ = True
                 Else
                     ' Any other byte keeps state 4 and sends nothing.

@@ -35,18 +35,18 @@ Partial Public Class Form1
     Dim Qtdqt_show As String  'QTDQT解码信息
     Dim Channel_show_true As Boolean = True '显示空信息
     Dim Return_set_option As String   '设置页面各控件字符串
-    Dim Jian_duo_show_value As Integer = 0 '键定义值
+    Dim Progress_show_value As Integer = 0 '进度显示值
     Dim Rsr232_read_write_end_BJ As Boolean = False  '读写结束标志
-    Dim Rsr232_com_jian_duo_value As String '键定义选择字符串
+    Dim Rsr232_com_name As String '读写命令名
     Dim Channel_freq_true As Boolean  '测试频率有效
     Dim Time_js As Integer = 0  '时间间隔计数
     Dim Jian_duo_value As Integer  '键定义值
-    Dim Temp1 As String      '处理信道数据中空数时间标记
-    Dim temp2 As String      '处理信道数据中空数时间标记
+    Dim Msg_text As String      '提示框内容
+    Dim Msg_title As String      '提示框标题
     Dim wo As Integer    '处理信道数据中空数时间标记
-    Dim power_save As Integer     '发射限时保存
-    Dim busy_save As Integer    '繁忙禁发保存
-    Dim voice_save As Integer      '静噪等级保存
+    Dim time_limit_save As Integer     '发射限时保存
+    Dim tone_save As Integer    '开机提示音保存
+    Dim squelch_save As Integer      '静噪等级保存
     Dim Key_save As Integer      '键定义保存
     Dim Rsr232_Start_Flag As Boolean = False    ' 二次连发启动间隔时间标记
 

@@ -2,7 +2,7 @@ Imports Xunit
 
 ''' <summary>
 ''' The bytes that a write sends are built by Rsr232_Write_data; each block is checked by decoding
-''' it back through the members that a read runs (Channel_f_show, Channle_f_option_show, Option_show).
+''' it back through the members that a read runs (Channel_f_show, Channel_f_option_show, Option_show).
 ''' </summary>
 Public Class RadioTests
     ''' <summary>The 68-byte answer that state 3 reads, with a 16-byte block at Offset.</summary>
@@ -22,7 +22,7 @@ Public Class RadioTests
             Place(Answer, (Channel Mod 4) * 16, Main.Rsr232_Write_data("channel", Channel \ 16, (Channel Mod 16) * 16))
             FillRow(Main, Channel - 1, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
             Main.Channel_f_show(Answer, Channel)
-            Main.Channle_f_option_show(Answer, Channel)
+            Main.Channel_f_option_show(Answer, Channel)
             Assert.Equal(Expected, RowCells(Main, Channel - 1))
         Next
         Assert.Equal(New Byte() {&H0, &H25, &H46, &H43, &H0, &H25, &H51, &H43, &H75, &H3, &H13, &H28},
@@ -79,11 +79,11 @@ Public Class RadioTests
     <Fact>
     Public Sub SetOption_FromAnotherThread_GoesThroughInvoke()
         Dim Main = Start()
-        Dim Reader As New Threading.Thread(Sub() Main.Delegete_Set_Option("Read", "静噪级别", "7"))
+        Dim Reader As New Threading.Thread(Sub() Main.Delegate_Set_Option("Read", "静噪级别", "7"))
         Reader.Start()
         WaitFor(Function() Not Reader.IsAlive)
         Assert.Equal(7, Main.静噪级别ComboBox.SelectedIndex)
-        Main.Delegete_Set_Option("Write", "键设定", Main.ComboBox2.Items(1))
+        Main.Delegate_Set_Option("Write", "键设定", Main.ComboBox2.Items(1))
         Assert.Equal(-1, Main.ComboBox2.SelectedIndex)
     End Sub
 
@@ -111,7 +111,7 @@ Public Class RadioTests
         Main.读频Button.Enabled = False
         Main.写频Button.Enabled = False
         Main.取消Button.Enabled = True
-        SetField(Main, "Jian_duo_show_value", 500)
+        SetField(Main, "Progress_show_value", 500)
         SetField(Main, "Rsr232_read_write_end_BJ", True)
         WaitFor(Function() Main.读频Button.Enabled)
         Assert.True(Main.读频Button.Enabled And Main.写频Button.Enabled)
@@ -130,7 +130,7 @@ Public Class RadioTests
         SetField(Main, "Rsr232_page_add", CByte(2))
         SetField(Main, "Rsr232_add", CByte(64))
         SetField(Main, "Rsr232_read_js", 68)
-        SetField(Main, "Jian_duo_show_value", 30)
+        SetField(Main, "Progress_show_value", 30)
         Main.取消Button.PerformClick()
         Assert.Equal({0, 0, 0, 1}, {Field(Main, "Rsr232_status"), Field(Main, "Rsr232_page_add"), Field(Main, "Rsr232_add"), Field(Main, "Rsr232_read_js")}.Select(Function(v) CInt(v)))
         Assert.True(Main.读频Button.Enabled And Main.写频Button.Enabled)
