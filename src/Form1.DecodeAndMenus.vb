@@ -45,14 +45,14 @@ Partial Public Class Form1
 
             ' The frequency is four BCD bytes, lowest byte first. For example, 00 25 46 43 gives
             ' "43462500", shown as "434.62500". Transmit uses the next four bytes.
-            MyString_show1 = value.ToString.Substring(6, 2) + value.ToString.Substring(4, 2) + value.ToString.Substring(2, 2) + value.ToString.Substring(0, 2)
-            MyString_ = MyString_show1.ToString.Substring(0, 3)
-            MyString_show2 = MyString_show1.ToString.Substring(3, 5)
+            MyString_show1 = value.Substring(6, 2) + value.Substring(4, 2) + value.Substring(2, 2) + value.Substring(0, 2)
+            MyString_ = MyString_show1.Substring(0, 3)
+            MyString_show2 = MyString_show1.Substring(3, 5)
             MyString_show1 = MyString_ + "." + MyString_show2
 
-            MyString_show2 = value.ToString.Substring(14, 2) + value.ToString.Substring(12, 2) + value.ToString.Substring(10, 2) + value.ToString.Substring(8, 2)
-            MyString_ = MyString_show2.ToString.Substring(0, 3)
-            MyString_show2 = MyString_show2.ToString.Substring(3, 5)
+            MyString_show2 = value.Substring(14, 2) + value.Substring(12, 2) + value.Substring(10, 2) + value.Substring(8, 2)
+            MyString_ = MyString_show2.Substring(0, 3)
+            MyString_show2 = MyString_show2.Substring(3, 5)
             MyString_show2 = MyString_ + "." + MyString_show2
             信道表DataGridView.Item("接收频率", Channel_count_show - 1).Value = MyString_show1
             信道表DataGridView.Item("发射频率", Channel_count_show - 1).Value = MyString_show2
@@ -75,20 +75,19 @@ Partial Public Class Form1
         If 255 = Rsr232_read_buffe_show(12 + (Channel_count_show Mod 4) * 16) Then
             信道表DataGridView.Item("QTDQT解码", Channel_count_show - 1).Value = "OFF"
         Else
-            ' The tone word is high*256+low. With Option Strict off, the String operand is added
-            ' numerically.
-            b = Rsr232_read_buffe_show(13 + (Channel_count_show Mod 4) * 16) * 256 + Rsr232_read_buffe_show(12 + (Channel_count_show Mod 4) * 16).ToString
+            ' The tone word is high*256+low.
+            b = Rsr232_read_buffe_show(13 + (Channel_count_show Mod 4) * 16) * 256 + Rsr232_read_buffe_show(12 + (Channel_count_show Mod 4) * 16)
             h = Rsr232_read_buffe_show(13 + (Channel_count_show Mod 4) * 16) And &HFE
             If h = 40 Then
                 ' The nine low bits become three octal digits. For example, low 0x13 with high
                 ' 0x28 gives b=0x2813, shown as "D023N".
-                d = CDbl(b And &H1C0) / 64
-                i = CDbl(b And &H38) / 8
+                d = (b And &H1C0) / 64
+                i = (b And &H38) / 8
                 b = b And &H7
                 MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "N"
             ElseIf h = 168 Then
-                d = CDbl(b And &H1C0) / 64
-                i = CDbl(b And &H38) / 8
+                d = (b And &H1C0) / 64
+                i = (b And &H38) / 8
                 b = b And &H7
                 MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "I"
             Else
@@ -111,16 +110,16 @@ Partial Public Class Form1
             信道表DataGridView.Item("QTDQT解码1", Channel_count_show - 1).Value = "OFF"
         Else
             ' Same decoding as above, for the second code pair at bytes 14 and 15.
-            b = Rsr232_read_buffe_show(15 + (Channel_count_show Mod 4) * 16) * 256 + Rsr232_read_buffe_show(14 + (Channel_count_show Mod 4) * 16).ToString
+            b = Rsr232_read_buffe_show(15 + (Channel_count_show Mod 4) * 16) * 256 + Rsr232_read_buffe_show(14 + (Channel_count_show Mod 4) * 16)
             h = Rsr232_read_buffe_show(15 + (Channel_count_show Mod 4) * 16) And &HFE
             If h = 40 Then
-                d = CDbl(b And &H1C0) / 64
-                i = CDbl(b And &H38) / 8
+                d = (b And &H1C0) / 64
+                i = (b And &H38) / 8
                 b = b And &H7
                 MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "N"
             ElseIf h = 168 Then
-                d = CDbl(b And &H1C0) / 64
-                i = CDbl(b And &H38) / 8
+                d = (b And &H1C0) / 64
+                i = (b And &H38) / 8
                 b = b And &H7
                 MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "I"
             Else

@@ -402,20 +402,6 @@ Partial Public Class Form1
         Enter_p90_rx(6) = &H33
         Enter_p90_rx(7) = &HFF
 
-        Dim Send_add_p90_buffer(11) As Byte '写地址的通信缓冲区
-        Send_add_p90_buffer(0) = &H57
-        Send_add_p90_buffer(1) = &H3
-        Send_add_p90_buffer(2) = &HD0
-        Send_add_p90_buffer(3) = &H8
-        Send_add_p90_buffer(4) = &H0
-        Send_add_p90_buffer(5) = &H0
-        Send_add_p90_buffer(6) = &HF4
-        Send_add_p90_buffer(7) = &H37
-        Send_add_p90_buffer(8) = &H30
-        Send_add_p90_buffer(9) = &H31
-        Send_add_p90_buffer(10) = &H33
-        Send_add_p90_buffer(11) = &H50
-
         ' A reply can arrive over several events: wait until all Rsr232_read_js bytes are in.
         If SerialPort1.BytesToRead < Rsr232_read_js Then Exit Sub
         ' Counts events only after the radio has answered the first 0x06; both buttons reset it to
@@ -492,10 +478,6 @@ Partial Public Class Form1
             Case 3
                 Select Case Read_Buffer(0)
                     Case &H57
-                        Dim Read_f_js As Integer
-                        Dim Temp As Integer
-                        Read_f_js = 4
-                        Temp = 0
                         ' Only page 0 shows four consecutive channels per block; page 1 is handled
                         ' below and later pages show nothing.
                         If 1 > Rsr232_page_add Then
