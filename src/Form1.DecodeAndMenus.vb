@@ -66,7 +66,7 @@ Partial Public Class Form1
         Dim b As Integer
         Dim h As Byte
         Dim d As Integer
-        Dim MyString_show2 As String = "OFF"
+        Dim Qtdqt_text As String = "OFF"
         If Channel_count_show = 0 Then Exit Sub '检查是否存在接收的频率
         ' Relies on Channel_f_show having filled this row first. An empty receive frequency means
         ' the channel is skipped.
@@ -84,23 +84,23 @@ Partial Public Class Form1
                 d = (b And &H1C0) / 64
                 i = (b And &H38) / 8
                 b = b And &H7
-                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "N"
+                Qtdqt_text = "D" + d.ToString + i.ToString + b.ToString + "N"
             ElseIf h = 168 Then
                 d = (b And &H1C0) / 64
                 i = (b And &H38) / 8
                 b = b And &H7
-                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "I"
+                Qtdqt_text = "D" + d.ToString + i.ToString + b.ToString + "I"
             Else
                 ' Any other value is a tone in tenths. 885 becomes "88.5" and 1318 becomes
                 ' "131.8".
-                MyString_show2 = b
-                If MyString_show2.Length = 3 Then
-                    MyString_show2 = MyString_show2.Substring(0, 2) + "." + MyString_show2.Substring(2, 1)
+                Qtdqt_text = b
+                If Qtdqt_text.Length = 3 Then
+                    Qtdqt_text = Qtdqt_text.Substring(0, 2) + "." + Qtdqt_text.Substring(2, 1)
                 Else
-                    MyString_show2 = MyString_show2.Substring(0, 3) + "." + MyString_show2.Substring(3, 1)
+                    Qtdqt_text = Qtdqt_text.Substring(0, 3) + "." + Qtdqt_text.Substring(3, 1)
                 End If
             End If
-            信道表DataGridView.Item("QTDQT解码", Channel_count_show - 1).Value = MyString_show2
+            信道表DataGridView.Item("QTDQT解码", Channel_count_show - 1).Value = Qtdqt_text
         End If
 
 
@@ -116,42 +116,42 @@ Partial Public Class Form1
                 d = (b And &H1C0) / 64
                 i = (b And &H38) / 8
                 b = b And &H7
-                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "N"
+                Qtdqt_text = "D" + d.ToString + i.ToString + b.ToString + "N"
             ElseIf h = 168 Then
                 d = (b And &H1C0) / 64
                 i = (b And &H38) / 8
                 b = b And &H7
-                MyString_show2 = "D" + d.ToString + i.ToString + b.ToString + "I"
+                Qtdqt_text = "D" + d.ToString + i.ToString + b.ToString + "I"
             Else
-                MyString_show2 = b
-                If MyString_show2.Length = 3 Then
-                    MyString_show2 = MyString_show2.Substring(0, 2) + "." + MyString_show2.Substring(2, 1)
+                Qtdqt_text = b
+                If Qtdqt_text.Length = 3 Then
+                    Qtdqt_text = Qtdqt_text.Substring(0, 2) + "." + Qtdqt_text.Substring(2, 1)
                 Else
-                    MyString_show2 = MyString_show2.Substring(0, 3) + "." + MyString_show2.Substring(3, 1)
+                    Qtdqt_text = Qtdqt_text.Substring(0, 3) + "." + Qtdqt_text.Substring(3, 1)
                 End If
             End If
-            信道表DataGridView.Item("QTDQT解码1", Channel_count_show - 1).Value = MyString_show2
+            信道表DataGridView.Item("QTDQT解码1", Channel_count_show - 1).Value = Qtdqt_text
         End If
 
 
         '繁忙禁发
-        Dim cc_show1 As Object
+        Dim Busy_bit As Object
         ' Bit 0x20 of record byte 13 set selects Items(0) for busy lockout. Clear selects
         ' Items(1).
-        cc_show1 = Rsr232_read_buffe_show(17 + (Channel_count_show Mod 4) * 16) And &H20
-        If cc_show1 = 32 Then
+        Busy_bit = Rsr232_read_buffe_show(17 + (Channel_count_show Mod 4) * 16) And &H20
+        If Busy_bit = 32 Then
             信道表DataGridView.Item("繁忙禁发", Channel_count_show - 1).Value = 繁忙禁发.Items(0)
-        ElseIf cc_show1 = 0 Then
+        ElseIf Busy_bit = 0 Then
             信道表DataGridView.Item("繁忙禁发", Channel_count_show - 1).Value = 繁忙禁发.Items(1)
         End If
 
         '宽窄
-        Dim cc_show2 As Object
+        Dim Width_bit As Object
         ' Bit 0x10 of the same byte selects the bandwidth item in the same way.
-        cc_show2 = Rsr232_read_buffe_show(17 + (Channel_count_show Mod 4) * 16) And &H10
-        If cc_show2 = 16 Then
+        Width_bit = Rsr232_read_buffe_show(17 + (Channel_count_show Mod 4) * 16) And &H10
+        If Width_bit = 16 Then
             信道表DataGridView.Item("宽窄", Channel_count_show - 1).Value = 宽窄.Items(0)
-        ElseIf cc_show2 = 0 Then
+        ElseIf Width_bit = 0 Then
             信道表DataGridView.Item("宽窄", Channel_count_show - 1).Value = 宽窄.Items(1)
         End If
     End Sub
